@@ -1,4 +1,3 @@
-Imports ScottPlot
 Imports System.Globalization
 Imports System.IO
 Imports System.Threading

@@ -170,8 +170,8 @@ Partial Public Class Form1
     Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
         Try
             Dim psi As New ProcessStartInfo("explorer.exe")
-            ' ArgumentList passes the path as a single argument, so spaces in it do not split it.
-            psi.ArgumentList.Add(TextBox22.Text)
+            ' The path is quoted as a single argument, so spaces in it do not split it.
+            psi.Arguments = """" & TextBox22.Text & """"
             psi.WindowStyle = ProcessWindowStyle.Minimized
             Process.Start(psi)
         Catch ex As Exception
