@@ -433,6 +433,37 @@ Module Module1
         saveFile.Close()
     End Sub
 
+    Sub salvataggioXLS(percorso As String)
+        Dim nomefile As String = percorso & "\output.xlsx"
+        ' The same table as output.txt: a header row, then one row per metre, written in one block
+        Dim dati(10000, 6) As Object
+        Dim intestazione() As String = {"distance (m)", "conc SO2", "conc NO2", "conc H2S", "conc p1", "conc p2", "conc p3 (ug/m3)"}
+        For j = 0 To 6
+            dati(0, j) = intestazione(j)
+        Next
+        For i = 0 To 10000 - 1 '  PASSO DI 1 m
+            dati(i + 1, 0) = i
+            dati(i + 1, 1) = concSO2(i)
+            dati(i + 1, 2) = concNO2(i)
+            dati(i + 1, 3) = concH2S(i)
+            dati(i + 1, 4) = concp1(i)
+            dati(i + 1, 5) = concp2(i)
+            dati(i + 1, 6) = concp3(i)
+        Next
+        ' Excel is reached late-bound, so no interop assembly is needed
+        Dim xlApp As Object = CreateObject("Excel.Application")
+        Dim xlWorkBook As Object = xlApp.Workbooks.Add()
+        Dim xlWorkSheet As Object = xlWorkBook.Sheets(1)
+        xlWorkSheet.Range("A1:G10001").Value = dati
+        xlApp.DisplayAlerts = False
+        xlWorkBook.SaveAs(nomefile)
+        xlWorkBook.Close()
+        xlApp.Quit()
+        For Each obj As Object In {xlWorkSheet, xlWorkBook, xlApp}
+            If System.Runtime.InteropServices.Marshal.IsComObject(obj) Then ReleaseObject(obj)
+        Next
+    End Sub
+
     Private Sub ReleaseObject(ByVal obj As Object)
         Try
             If obj IsNot Nothing Then
