@@ -439,6 +439,7 @@ Partial Public Class Form1
                 TextBox10.Text = "1"
                 MW_p2 = 1
             End If
+            TextBox11_TextChanged(sender, e)
         Catch
             TextBox10.Text = "1"
             MW_p2 = 1
@@ -455,6 +456,7 @@ Partial Public Class Form1
                 TextBox9.Text = "1"
                 MW_p3 = 1
             End If
+            TextBox8_TextChanged(sender, e)
         Catch
             TextBox9.Text = "1"
             MW_p3 = 1
