@@ -59,6 +59,8 @@ Partial Public Class Form1
         End If
         If CheckBox7.Checked = True Then
             fanexist = True
+        Else
+            fanexist = False
         End If
 
         nelbow = Convert.ToDouble(TextBox63.Text, CultureInfo.InvariantCulture)
