@@ -531,7 +531,7 @@ Partial Public Class Form1
 
     Private Sub ManualitalianVersionToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ManualitalianVersionToolStripMenuItem.Click
         Try
-            Dim newsc As String = Application.StartupPath() & "StackCalc_ITA.pdf"
+            Dim newsc As String = Application.StartupPath() & "\StackCalc_ITA.pdf"
             Shell("explorer.exe " & newsc)
         Catch ex As Exception
             MessageBox.Show("Error: Something strange happened. Original error: " + ex.Message)
@@ -540,7 +540,7 @@ Partial Public Class Form1
 
     Private Sub HelpToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles HelpToolStripMenuItem.Click
         Try
-            Dim newsc As String = Application.StartupPath() & "StackCalc_ENG.pdf"
+            Dim newsc As String = Application.StartupPath() & "\StackCalc_ENG.pdf"
             Shell("explorer.exe " & newsc)
         Catch ex As Exception
             MessageBox.Show("Error: Something strange happened. Original error: " + ex.Message)
