@@ -17,6 +17,17 @@ Public Class FormTests
     End Sub
 
     <Fact>
+    Sub StartFillsFlowsAndTellsWhetherExcelIsInstalled()
+        Dim form As Form1 = NewMainForm()
+        Assert.Equal("5354.58", form.TextBox46.Text)
+        Assert.Equal("0.67", form.TextBox56.Text)
+        Assert.Equal("193873.20", form.TextBox60.Text)
+        Assert.Equal(IsExcelInstalled(), excelInstalled)
+        Assert.Equal(If(excelInstalled, "Microsoft Excel is installed.", "Microsoft Excel is NOT installed."), form.MicrosoftExcelNotInstalledToolStripMenuItem.Text)
+        Assert.Equal(excelInstalled, form.CheckBox2.Enabled)
+    End Sub
+
+    <Fact>
     Sub CompositionUpdatesKmolAndTotalFlow()
         Dim form As Form1 = NewMainForm()
         form.TextBox1.Text = "1000"
