@@ -77,26 +77,21 @@ Public Class Range
     ' The address is in A1 style; the range starts at its first cell ("B2" of "B2:D9").
     Friend Sub New(sheet As Worksheet, address As String)
         Me.sheet = sheet
-        Dim first As Match = Regex.Match(address.ToUpperInvariant(), "^\$?([A-Z]+)\$?(\d+)")
-        If Not first.Success Then Throw New ArgumentException("Bad range address: " & address)
+        Dim first As Match = Regex.Match(address, "^([A-Z]+)(\d+)")
         For Each letter As Char In first.Groups(1).Value
             firstColumn = firstColumn * 26 + (AscW(letter) - AscW("A"c) + 1)
         Next
         firstRow = Integer.Parse(first.Groups(2).Value)
     End Sub
 
-    ' A two-dimensional array fills the cells from the range's first cell on; any other value
-    ' goes into that first cell.
+    ' The program hands over one two-dimensional, zero-based block, which fills the cells from
+    ' the range's first cell on.
     Public WriteOnly Property Value As Object
         Set(value As Object)
-            Dim block As Array = TryCast(value, Array)
-            If block Is Nothing OrElse block.Rank <> 2 Then
-                sheet.SetCell(firstRow, firstColumn, value)
-                Return
-            End If
-            For r = block.GetLowerBound(0) To block.GetUpperBound(0)
-                For c = block.GetLowerBound(1) To block.GetUpperBound(1)
-                    sheet.SetCell(firstRow + r - block.GetLowerBound(0), firstColumn + c - block.GetLowerBound(1), block.GetValue(r, c))
+            Dim block As Array = DirectCast(value, Array)
+            For r = 0 To block.GetUpperBound(0)
+                For c = 0 To block.GetUpperBound(1)
+                    sheet.SetCell(firstRow + r, firstColumn + c, block.GetValue(r, c))
                 Next
             Next
         End Set
