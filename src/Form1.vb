@@ -11,6 +11,9 @@ Partial Public Class Form1
         'la variabile di uscita è ResultsText
 
         Dim index_speed As Integer
+        Dim curve As Boolean
+        Dim derivative As Boolean
+        Dim valve As Boolean
 
         ' The doubles joined into the log with & use the current culture, so this keeps the
         ' decimal point as "." in every line. The setting stays on the UI thread after the handler
@@ -18,66 +21,67 @@ Partial Public Class Form1
         Thread.CurrentThread.CurrentCulture = CultureInfo.InvariantCulture
         Thread.CurrentThread.CurrentUICulture = CultureInfo.InvariantCulture
 
-        ID = Convert.ToDouble(TextBox14.Text, CultureInfo.InvariantCulture)
-        IDtip = Convert.ToDouble(TextBox26.Text, CultureInfo.InvariantCulture)
-        stackH = Convert.ToDouble(TextBox15.Text, CultureInfo.InvariantCulture)
-        N2F = Convert.ToDouble(TextBox1.Text, CultureInfo.InvariantCulture)
-        O2F = Convert.ToDouble(TextBox2.Text, CultureInfo.InvariantCulture)
-        ArF = Convert.ToDouble(TextBox18.Text, CultureInfo.InvariantCulture)
-        CO2F = Convert.ToDouble(TextBox3.Text, CultureInfo.InvariantCulture)
-        H2OF = Convert.ToDouble(TextBox7.Text, CultureInfo.InvariantCulture)
-        SO2F = Convert.ToDouble(TextBox4.Text, CultureInfo.InvariantCulture)
-        NO2F = Convert.ToDouble(TextBox20.Text, CultureInfo.InvariantCulture)
-        H2SF = Convert.ToDouble(TextBox23.Text, CultureInfo.InvariantCulture)
-        poll1F = Convert.ToDouble(TextBox6.Text, CultureInfo.InvariantCulture)
-        poll2F = Convert.ToDouble(TextBox11.Text, CultureInfo.InvariantCulture)
-        poll3F = Convert.ToDouble(TextBox8.Text, CultureInfo.InvariantCulture)
+        Try
+            ID = Convert.ToDouble(TextBox14.Text, CultureInfo.InvariantCulture)
+            IDtip = Convert.ToDouble(TextBox26.Text, CultureInfo.InvariantCulture)
+            stackH = Convert.ToDouble(TextBox15.Text, CultureInfo.InvariantCulture)
+            N2F = Convert.ToDouble(TextBox1.Text, CultureInfo.InvariantCulture)
+            O2F = Convert.ToDouble(TextBox2.Text, CultureInfo.InvariantCulture)
+            ArF = Convert.ToDouble(TextBox18.Text, CultureInfo.InvariantCulture)
+            CO2F = Convert.ToDouble(TextBox3.Text, CultureInfo.InvariantCulture)
+            H2OF = Convert.ToDouble(TextBox7.Text, CultureInfo.InvariantCulture)
+            SO2F = Convert.ToDouble(TextBox4.Text, CultureInfo.InvariantCulture)
+            NO2F = Convert.ToDouble(TextBox20.Text, CultureInfo.InvariantCulture)
+            H2SF = Convert.ToDouble(TextBox23.Text, CultureInfo.InvariantCulture)
+            poll1F = Convert.ToDouble(TextBox6.Text, CultureInfo.InvariantCulture)
+            poll2F = Convert.ToDouble(TextBox11.Text, CultureInfo.InvariantCulture)
+            poll3F = Convert.ToDouble(TextBox8.Text, CultureInfo.InvariantCulture)
 
-        MW_p1 = Convert.ToDouble(TextBox5.Text, CultureInfo.InvariantCulture)
-        MW_p2 = Convert.ToDouble(TextBox10.Text, CultureInfo.InvariantCulture)
-        MW_p3 = Convert.ToDouble(TextBox9.Text, CultureInfo.InvariantCulture)
+            MW_p1 = Convert.ToDouble(TextBox5.Text, CultureInfo.InvariantCulture)
+            MW_p2 = Convert.ToDouble(TextBox10.Text, CultureInfo.InvariantCulture)
+            MW_p3 = Convert.ToDouble(TextBox9.Text, CultureInfo.InvariantCulture)
 
-        Tstack = Convert.ToDouble(TextBox12.Text, CultureInfo.InvariantCulture)
-        Tamb = Convert.ToDouble(TextBox13.Text, CultureInfo.InvariantCulture)
-        Pamb = Convert.ToDouble(TextBox17.Text, CultureInfo.InvariantCulture)
+            Tstack = Convert.ToDouble(TextBox12.Text, CultureInfo.InvariantCulture)
+            Tamb = Convert.ToDouble(TextBox13.Text, CultureInfo.InvariantCulture)
+            Pamb = Convert.ToDouble(TextBox17.Text, CultureInfo.InvariantCulture)
 
-        vwind0 = Convert.ToDouble(TextBox19.Text, CultureInfo.InvariantCulture)
+            vwind0 = Convert.ToDouble(TextBox19.Text, CultureInfo.InvariantCulture)
 
-        Dim curve As Boolean
-        Dim derivative As Boolean
-        Dim valve As Boolean
+            'CHECKBOXES
+            If CheckBox1.Checked = True Then
+                curve = True
+            End If
+            If CheckBox5.Checked = True Then
+                derivative = True
+            End If
+            If CheckBox6.Checked = True Then
+                valve = True
+            End If
+            If CheckBox7.Checked = True Then
+                fanexist = True
+            Else
+                fanexist = False
+            End If
 
-        'CHECKBOXES
-        If CheckBox1.Checked = True Then
-            curve = True
-        End If
-        If CheckBox5.Checked = True Then
-            derivative = True
-        End If
-        If CheckBox6.Checked = True Then
-            valve = True
-        End If
-        If CheckBox7.Checked = True Then
-            fanexist = True
-        Else
-            fanexist = False
-        End If
+            nelbow = Convert.ToDouble(TextBox63.Text, CultureInfo.InvariantCulture)
+            nmiter1 = Convert.ToDouble(TextBox78.Text, CultureInfo.InvariantCulture)
+            nmiter15 = Convert.ToDouble(TextBox79.Text, CultureInfo.InvariantCulture)
+            nmiter2 = Convert.ToDouble(TextBox80.Text, CultureInfo.InvariantCulture)
+            nmiter3_1 = Convert.ToDouble(TextBox81.Text, CultureInfo.InvariantCulture)
+            nmiter3_15 = Convert.ToDouble(TextBox82.Text, CultureInfo.InvariantCulture)
+            nmiter3_2 = Convert.ToDouble(TextBox83.Text, CultureInfo.InvariantCulture)
 
-        nelbow = Convert.ToDouble(TextBox63.Text, CultureInfo.InvariantCulture)
-        nmiter1 = Convert.ToDouble(TextBox78.Text, CultureInfo.InvariantCulture)
-        nmiter15 = Convert.ToDouble(TextBox79.Text, CultureInfo.InvariantCulture)
-        nmiter2 = Convert.ToDouble(TextBox80.Text, CultureInfo.InvariantCulture)
-        nmiter3_1 = Convert.ToDouble(TextBox81.Text, CultureInfo.InvariantCulture)
-        nmiter3_15 = Convert.ToDouble(TextBox82.Text, CultureInfo.InvariantCulture)
-        nmiter3_2 = Convert.ToDouble(TextBox83.Text, CultureInfo.InvariantCulture)
+            index_speed = ComboBox1.SelectedIndex
 
-        index_speed = ComboBox1.SelectedIndex
+            ' The field is a percentage, so 10 becomes 0.10.
+            TH_overdesign = Convert.ToDouble(TextBox27.Text, CultureInfo.InvariantCulture) / 100
 
-        ' The field is a percentage, so 10 becomes 0.10.
-        TH_overdesign = Convert.ToDouble(TextBox27.Text, CultureInfo.InvariantCulture) / 100
-
-        visco = Convert.ToDouble(TextBox61.Text, CultureInfo.InvariantCulture)
-        e_r = Convert.ToDouble(TextBox62.Text, CultureInfo.InvariantCulture)
+            visco = Convert.ToDouble(TextBox61.Text, CultureInfo.InvariantCulture)
+            e_r = Convert.ToDouble(TextBox62.Text, CultureInfo.InvariantCulture)
+        Catch ex As Exception
+            MessageBox.Show("Error: Each field must hold a number. Original error: " & ex.Message)
+            Exit Sub
+        End Try
 
         ResultsText.Clear()
         ResultsText.AppendText("Start of calculation...")

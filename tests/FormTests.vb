@@ -17,6 +17,14 @@ Public Class FormTests
     End Sub
 
     <Fact>
+    Sub AFieldWithNoNumberStopsTheCalculationWithAMessage()
+        Dim form As Form1 = NewMainForm()
+        form.TextBox1.Text = ""
+        Assert.True(ClosesAMessageBox(Sub() form.Button1.PerformClick()))
+        Assert.DoesNotContain("Start of calculation", form.ResultsText.Text)
+    End Sub
+
+    <Fact>
     Sub StartFillsFlowsAndTellsWhetherExcelIsInstalled()
         Dim form As Form1 = NewMainForm()
         Assert.Equal("5354.58", form.TextBox46.Text)

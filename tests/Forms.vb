@@ -15,6 +15,22 @@ Module Forms
         Return Global.StackCalc.My.MyProject.Forms.Form2
     End Function
 
+    ' Mono's MessageBox waits for a click: a timer closes the first one that the action opens.
+    Function ClosesAMessageBox(action As Action) As Boolean
+        Dim closed As Boolean = False
+        Dim timer As New Timer With {.Interval = 200}
+        AddHandler timer.Tick, Sub()
+                                   For Each box As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal).ToList()
+                                       box.Close()
+                                       closed = True
+                                   Next
+                               End Sub
+        timer.Start()
+        action()
+        timer.Dispose()
+        Return closed
+    End Function
+
     Function NewFolder() As String
         Dim folder As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
         Directory.CreateDirectory(folder)
