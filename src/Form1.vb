@@ -191,6 +191,7 @@ Partial Public Class Form1
             If IDtip / ID > 1 Then
                 IDtip = ID
             End If
+            vgas_tip = massflow / rhos / 3600 / (Math.PI / 4 * IDtip ^ 2)
 
             deltaP = DPs(ID, IDtip, rhos, stackH, massflow, curve, derivative, valve, nelbow, nmiter1, nmiter15, nmiter2, nmiter3_1, nmiter3_15, nmiter3_2)
 
@@ -269,6 +270,7 @@ Partial Public Class Form1
             If IDtip / ID > 1 Then
                 IDtip = ID
             End If
+            vgas_tip = massflow / rhos / 3600 / (Math.PI / 4 * IDtip ^ 2)
 
             deltaP = DPs(ID, IDtip, rhos, stackH, massflow, curve, derivative, valve, nelbow, nmiter1, nmiter15, nmiter2, nmiter3_1, nmiter3_15, nmiter3_2)
             ResultsText.AppendText("Stack deltaP (Pa): " & deltaP.ToString("F2") & vbCrLf)

@@ -84,11 +84,14 @@ Public Class FormTests
         Dim form As Form1 = NewMainForm()
         percorsoCSV = NewFolder()
         form.TextBox14.Text = "2"
-        form.TextBox26.Text = "2"
+        form.TextBox26.Text = "1"
         form.CheckBox7.Checked = True
         form.Button1.PerformClick()
         Assert.Equal(2.0, ID)
         Assert.DoesNotContain("Tentative", form.ResultsText.Text)
+        ' The tip is held at 0.6 times the bore, and its velocity follows it.
+        Assert.Equal(1.2, IDtip, 9)
+        Assert.Equal(vgas * (ID / IDtip) ^ 2, vgas_tip, 9)
         form.CheckBox7.Checked = False
         form.Button1.PerformClick()
         Assert.Contains("Tentative 1:", form.ResultsText.Text)
