@@ -60,13 +60,13 @@ Partial Public Class Form1
         Try
 
             ' Values at or below -273.15 are replaced by the default. Setting the text raises this
-            ' handler again, and the default passes, so there is no loop.
+            ' handler again, and the default passes, so there is no loop. Unparsable text, such as
+            ' a lone minus sign, is left as typed.
             If Convert.ToDouble(TextBox12.Text, Globalization.CultureInfo.InvariantCulture) <= -273.15 Then
                 TextBox12.Text = "100"
             End If
 
         Catch ex As Exception
-            TextBox12.Text = "100"
         End Try
     End Sub
     Private Sub TextBox13_TextChanged(sender As Object, e As EventArgs) Handles TextBox13.TextChanged
@@ -76,14 +76,13 @@ Partial Public Class Form1
                 TextBox13.Text = "20"
             End If
         Catch ex As Exception
-            TextBox13.Text = "20"
         End Try
     End Sub
 
     Private Sub TextBox15_TextChanged(sender As Object, e As EventArgs) Handles TextBox15.TextChanged
         Try
 
-            If Convert.ToDouble(TextBox15.Text, Globalization.CultureInfo.InvariantCulture) <= 0 Then
+            If Convert.ToDouble(TextBox15.Text, Globalization.CultureInfo.InvariantCulture) < 0 Then
                 TextBox15.Text = "40"
             End If
         Catch ex As Exception
@@ -93,9 +92,9 @@ Partial Public Class Form1
     Private Sub TextBox17_TextChanged(sender As Object, e As EventArgs) Handles TextBox17.TextChanged
         Try
 
-            ' Zero is rejected here as well as negatives. The invariant culture reads "," as a
-            ' thousands separator, so "1,013" parses as 1013 and is kept.
-            If Convert.ToDouble(TextBox17.Text, Globalization.CultureInfo.InvariantCulture) <= 0 Then
+            ' Zero is kept, so the leading zero of a value below one can be typed. The invariant
+            ' culture reads "," as a thousands separator, so "1,013" parses as 1013 and is kept.
+            If Convert.ToDouble(TextBox17.Text, Globalization.CultureInfo.InvariantCulture) < 0 Then
                 TextBox17.Text = "1.013"
             End If
         Catch ex As Exception
@@ -106,7 +105,7 @@ Partial Public Class Form1
     Private Sub TextBox19_TextChanged(sender As Object, e As EventArgs) Handles TextBox19.TextChanged
         Try
 
-            ' Zero is accepted here, unlike the fields checked with <= 0.
+            ' Zero is accepted here.
             If Convert.ToDouble(TextBox19.Text, Globalization.CultureInfo.InvariantCulture) < 0 Then
                 TextBox19.Text = "3"
             End If
@@ -128,7 +127,7 @@ Partial Public Class Form1
     Private Sub TextBox61_TextChanged(sender As Object, e As EventArgs) Handles TextBox61.TextChanged
         Try
 
-            If Convert.ToDouble(TextBox61.Text, Globalization.CultureInfo.InvariantCulture) <= 0 Then
+            If Convert.ToDouble(TextBox61.Text, Globalization.CultureInfo.InvariantCulture) < 0 Then
                 TextBox61.Text = "0.015"
             End If
         Catch ex As Exception

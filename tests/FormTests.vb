@@ -50,8 +50,17 @@ Public Class FormTests
     <Fact>
     Sub FieldChecksKeepValuesInRange()
         Dim form As Form1 = NewMainForm()
-        form.TextBox15.Text = "0"
+        form.TextBox15.Text = "-1"
         Assert.Equal("40", form.TextBox15.Text)
+        ' What a user has typed so far stands: the leading zero of 0.5, the minus sign of -5.
+        For Each box In {form.TextBox15, form.TextBox17, form.TextBox61}
+            box.Text = "0"
+            Assert.Equal("0", box.Text)
+        Next
+        For Each box In {form.TextBox12, form.TextBox13}
+            box.Text = "-"
+            Assert.Equal("-", box.Text)
+        Next
         form.TextBox12.Text = "-300"
         Assert.Equal("100", form.TextBox12.Text)
         form.TextBox26.Text = "3"
