@@ -427,7 +427,7 @@ Module Module1
         saveFile.WriteLine("--------------------------------------------------------------")
         saveFile.WriteLine("Stack pollutant dispersion at ground in the direction of wind")
         saveFile.WriteLine("distance (m),conc SO2,conc NO2, conc H2S, conc p1, conc p2, conc p3 (ug/m3)")
-        For i = 0 To 10000 - 1 '  PASSO DI 1 m
+        For i = 1 To 10000 '  PASSO DI 1 m
             saveFile.WriteLine(CStr(i) + "," + concSO2(i).ToString("F6") + "," + concNO2(i).ToString("F6") + "," + concH2S(i).ToString("F6") + "," + concp1(i).ToString("F6") + "," + concp2(i).ToString("F6") + "," + concp3(i).ToString("F6"))
         Next
         saveFile.Close()
@@ -441,14 +441,14 @@ Module Module1
         For j = 0 To 6
             dati(0, j) = intestazione(j)
         Next
-        For i = 0 To 10000 - 1 '  PASSO DI 1 m
-            dati(i + 1, 0) = i
-            dati(i + 1, 1) = concSO2(i)
-            dati(i + 1, 2) = concNO2(i)
-            dati(i + 1, 3) = concH2S(i)
-            dati(i + 1, 4) = concp1(i)
-            dati(i + 1, 5) = concp2(i)
-            dati(i + 1, 6) = concp3(i)
+        For i = 1 To 10000 '  PASSO DI 1 m
+            dati(i, 0) = i
+            dati(i, 1) = concSO2(i)
+            dati(i, 2) = concNO2(i)
+            dati(i, 3) = concH2S(i)
+            dati(i, 4) = concp1(i)
+            dati(i, 5) = concp2(i)
+            dati(i, 6) = concp3(i)
         Next
         ' Excel is reached late-bound, so no interop assembly is needed
         Dim xlApp As Object = CreateObject("Excel.Application")

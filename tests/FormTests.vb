@@ -147,7 +147,7 @@ Public Class FormTests
         Assert.Equal(10001, rows.Count)
         Assert.Equal("distance (m)", rows(0)("A"))
         For Each distance In {1, 500, 9999}
-            Dim row As IDictionary(Of String, Object) = rows(distance + 1)
+            Dim row As IDictionary(Of String, Object) = rows(distance)
             Assert.Equal(distance, CDbl(row("A")))
             Assert.Equal(concSO2(distance), CDbl(row("B")), 9)
             Assert.Equal(concp3(distance), CDbl(row("G")), 9)
