@@ -526,10 +526,11 @@ Module Module1
     Function IsExcelInstalled() As Boolean
         Try
             ' Cerca la chiave di registro associata a Excel
-            Dim excelKey As Microsoft.Win32.RegistryKey = Registry.ClassesRoot.OpenSubKey("Excel.Application")
+            Using excelKey As Microsoft.Win32.RegistryKey = Registry.ClassesRoot.OpenSubKey("Excel.Application")
 
-            ' Se la chiave esiste, Excel è installato
-            Return excelKey IsNot Nothing
+                ' Se la chiave esiste, Excel è installato
+                Return excelKey IsNot Nothing
+            End Using
         Catch ex As Exception
             ' In caso di eccezioni, assumiamo che Excel non sia installato
             Return False
