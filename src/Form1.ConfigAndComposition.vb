@@ -538,7 +538,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub HelpToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles HelpToolStripMenuItem.Click
+    Private Sub ManualenglishVersionToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ManualenglishVersionToolStripMenuItem.Click
         Try
             Dim newsc As String = Application.StartupPath() & "\StackCalc_ENG.pdf"
             Shell("explorer.exe " & newsc)

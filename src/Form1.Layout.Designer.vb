@@ -12,8 +12,8 @@ Partial Class Form1
         OpenAConfigFileToolStripMenuItem = New ToolStripMenuItem()
         SaveAConfigFileToolStripMenuItem = New ToolStripMenuItem()
         ExitToolStripMenuItem = New ToolStripMenuItem()
-        AboutToolStripMenuItem = New ToolStripMenuItem()
         HelpToolStripMenuItem = New ToolStripMenuItem()
+        ManualenglishVersionToolStripMenuItem = New ToolStripMenuItem()
         ManualitalianVersionToolStripMenuItem = New ToolStripMenuItem()
         AboutToolStripMenuItem1 = New ToolStripMenuItem()
         AboutToolStripMenuItem2 = New ToolStripMenuItem()
@@ -175,7 +175,7 @@ Partial Class Form1
         ' 
         ' MenuStrip1
         ' 
-        MenuStrip1.Items.AddRange(New ToolStripItem() {FileToolStripMenuItem, AboutToolStripMenuItem, AboutToolStripMenuItem1, MicrosoftExcelNotInstalledToolStripMenuItem})
+        MenuStrip1.Items.AddRange(New ToolStripItem() {FileToolStripMenuItem, HelpToolStripMenuItem, AboutToolStripMenuItem1, MicrosoftExcelNotInstalledToolStripMenuItem})
         MenuStrip1.Location = New Point(0, 0)
         MenuStrip1.Name = "MenuStrip1"
         MenuStrip1.Size = New Size(882, 24)
@@ -207,18 +207,18 @@ Partial Class Form1
         ExitToolStripMenuItem.Size = New Size(180, 22)
         ExitToolStripMenuItem.Text = "Exit"
         ' 
-        ' AboutToolStripMenuItem
-        ' 
-        AboutToolStripMenuItem.DropDownItems.AddRange(New ToolStripItem() {HelpToolStripMenuItem, ManualitalianVersionToolStripMenuItem})
-        AboutToolStripMenuItem.Name = "AboutToolStripMenuItem"
-        AboutToolStripMenuItem.Size = New Size(44, 20)
-        AboutToolStripMenuItem.Text = "Help"
-        ' 
         ' HelpToolStripMenuItem
         ' 
+        HelpToolStripMenuItem.DropDownItems.AddRange(New ToolStripItem() {ManualenglishVersionToolStripMenuItem, ManualitalianVersionToolStripMenuItem})
         HelpToolStripMenuItem.Name = "HelpToolStripMenuItem"
-        HelpToolStripMenuItem.Size = New Size(204, 22)
-        HelpToolStripMenuItem.Text = "Manual (english version)"
+        HelpToolStripMenuItem.Size = New Size(44, 20)
+        HelpToolStripMenuItem.Text = "Help"
+        ' 
+        ' ManualenglishVersionToolStripMenuItem
+        ' 
+        ManualenglishVersionToolStripMenuItem.Name = "ManualenglishVersionToolStripMenuItem"
+        ManualenglishVersionToolStripMenuItem.Size = New Size(204, 22)
+        ManualenglishVersionToolStripMenuItem.Text = "Manual (english version)"
         ' 
         ' ManualitalianVersionToolStripMenuItem
         ' 

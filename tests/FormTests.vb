@@ -165,7 +165,7 @@ Public Class FormTests
         Environment.SetEnvironmentVariable("PATH", folder & ":" & searchPath)
         Try
             Dim form As Form1 = NewMainForm()
-            form.HelpToolStripMenuItem.PerformClick()
+            form.ManualenglishVersionToolStripMenuItem.PerformClick()
             Dim manual As String = Application.StartupPath & "\StackCalc_ENG.pdf"
             Assert.Equal({manual}, WaitForLines(opened, 1))
             Assert.True(File.Exists(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "StackCalc_ENG.pdf")))
