@@ -3,8 +3,7 @@ Imports Microsoft.Win32
 Module Module1
 
     ''' <summary>
-    ''' The loops run 1 to MAXpoints, but the arrays are sized with the literal 10000. Raising
-    ''' MAXpoints therefore also needs larger arrays.
+    ''' The number of points, one per metre downwind; the loops run 1 to MAXpoints.
     ''' </summary>
     Public Const MAXpoints As Integer = 10000
 
@@ -33,7 +32,7 @@ Module Module1
     Public vgas As Double, vgas_tip As Double, stackeffect As Double, deltaP As Double
     Public dH As Double, He As Double
     Public reynolds As Double, darcy As Double, visco As Double
-    Public e_r As Double 'rugosit?
+    Public e_r As Double 'rugosità
     Public Const Kelbow90 As Double = 0.35 'loss coeff for elbow 90 deg
     Public Const Kmiter1 As Double = 0.72 'loss coeff for miter bend 60 deg
     Public Const Kmiter15 As Double = 0.583
@@ -43,19 +42,19 @@ Module Module1
     Public Const Kmiter3_2 As Double = 0.131
     Public nelbow As Double, nmiter1 As Double, nmiter15 As Double, nmiter2 As Double, nmiter3_1 As Double, nmiter3_15 As Double, nmiter3_2 As Double
     ''' <summary>
-    ''' Each array has 10001 elements, indices 0 to 10000. Both models fill indices 1 to 10000.
+    ''' Each array has indices 0 to MAXpoints. Both models fill indices 1 to MAXpoints.
     ''' </summary>
-    Public concSO2(10000) As Double, concNO2(10000) As Double, concH2S(10000) As Double, concp1(10000) As Double, concp2(10000) As Double, concp3(10000) As Double
+    Public concSO2(MAXpoints) As Double, concNO2(MAXpoints) As Double, concH2S(MAXpoints) As Double, concp1(MAXpoints) As Double, concp2(MAXpoints) As Double, concp3(MAXpoints) As Double
     Public sigmay As Double, sigmaz As Double
     ''' <summary>
     ''' These per-index arrays exist so parallel iterations never share sigma or term values. Each
-    ''' holds 10002 elements, so index 10000 fits.
+    ''' holds MAXpoints + 2 elements, so index MAXpoints fits.
     ''' </summary>
-    Dim sigmayMP(10001) As Double
-    Dim sigmazMP(10001) As Double
-    Dim A(10001) As Double
-    Dim B(10001) As Double
-    Dim C(10001) As Double
+    Dim sigmayMP(MAXpoints + 1) As Double
+    Dim sigmazMP(MAXpoints + 1) As Double
+    Dim A(MAXpoints + 1) As Double
+    Dim B(MAXpoints + 1) As Double
+    Dim C(MAXpoints + 1) As Double
     Public Const versione As String = "1.2"
     Public Const author As String = " by Alex Sample"
     Public excelInstalled As Boolean
@@ -290,10 +289,10 @@ Module Module1
         Dim options As ParallelOptions = New ParallelOptions()
         ' This caps the loop at 8 concurrent workers.
         options.MaxDegreeOfParallelism = 8
-        ' Parallel.For excludes its upper bound, so i runs 1 to 10000, the same points as the 1 To
-        ' MAXpoints loop in gaussianmodel. Each iteration reads and writes only index i of every
+        ' Parallel.For excludes its upper bound, so i runs 1 to MAXpoints, the same points as the
+        ' loop in gaussianmodel. Each iteration reads and writes only index i of every
         ' array, so iterations share no slot and need no locking.
-        Parallel.For(1, 10001, options, Sub(i)
+        Parallel.For(1, MAXpoints + 1, options, Sub(i)
                                             If atmclass = 0 Then
                                                 sigmayMP(i) = 0.22 * i / Math.Sqrt(1 + 0.0001 * i)
                                                 sigmazMP(i) = 0.2 * i
@@ -375,7 +374,6 @@ Module Module1
         ElseIf selectedclass = 5 Then
             vwind = u0 * ((stackH / 10) ^ (0.4))
         End If
-        vwind = vwind
         Return vwind
     End Function
 
@@ -427,7 +425,7 @@ Module Module1
         saveFile.WriteLine("--------------------------------------------------------------")
         saveFile.WriteLine("Stack pollutant dispersion at ground in the direction of wind")
         saveFile.WriteLine("distance (m),conc SO2,conc NO2, conc H2S, conc p1, conc p2, conc p3 (ug/m3)")
-        For i = 1 To 10000 '  PASSO DI 1 m
+        For i = 1 To MAXpoints '  PASSO DI 1 m
             saveFile.WriteLine(CStr(i) + "," + concSO2(i).ToString("F6") + "," + concNO2(i).ToString("F6") + "," + concH2S(i).ToString("F6") + "," + concp1(i).ToString("F6") + "," + concp2(i).ToString("F6") + "," + concp3(i).ToString("F6"))
         Next
         saveFile.Close()
@@ -436,12 +434,12 @@ Module Module1
     Sub salvataggioXLS(percorso As String)
         Dim nomefile As String = percorso & "\output.xlsx"
         ' The same table as output.txt: a header row, then one row per metre, written in one block
-        Dim dati(10000, 6) As Object
+        Dim dati(MAXpoints, 6) As Object
         Dim intestazione() As String = {"distance (m)", "conc SO2", "conc NO2", "conc H2S", "conc p1", "conc p2", "conc p3 (ug/m3)"}
         For j = 0 To 6
             dati(0, j) = intestazione(j)
         Next
-        For i = 1 To 10000 '  PASSO DI 1 m
+        For i = 1 To MAXpoints '  PASSO DI 1 m
             dati(i, 0) = i
             dati(i, 1) = concSO2(i)
             dati(i, 2) = concNO2(i)
