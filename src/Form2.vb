@@ -4,12 +4,6 @@ Public Class Form2
     Private FormsPlot1 As New ScottPlot.WinForms.FormsPlot
     Private Sub Form2_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
-        ' Creation of horizontal axis (x = distance from stack)
-        Dim x(10000) As Double
-        For i As Integer = 0 To 10000
-            x(i) = i
-        Next
-
         FormsPlot1.Dock = DockStyle.Fill
         Me.Controls.Add(FormsPlot1)
         ' Move the plot to the front of the z-order so it docks last. Its Fill then takes only the
@@ -77,43 +71,43 @@ Public Class Form2
         TextBox59.Text = vgas.ToString("F2")
 
         ' Print the highest concS02
-        Dim concSO2max As Double = Linq.Enumerable.Max(concSO2)
+        Dim concmax As Double = Linq.Enumerable.Max(concSO2)
         ' IndexOf returns the first match, so on a tie the nearest distance is shown. The index is
         ' printed directly as the distance in metres. Max throws if an array is empty.
-        Dim maxSO2index As Integer = Array.IndexOf(concSO2, concSO2max)
-        TextBox64.Text = concSO2max.ToString("F2")
-        TextBox70.Text = maxSO2index.ToString
+        Dim maxindex As Integer = Array.IndexOf(concSO2, concmax)
+        TextBox64.Text = concmax.ToString("F2")
+        TextBox70.Text = maxindex.ToString
 
         ' Print the highest concNO2
-        concSO2max = Linq.Enumerable.Max(concNO2)
-        maxSO2index = Array.IndexOf(concNO2, concSO2max)
-        TextBox65.Text = concSO2max.ToString("F2")
-        TextBox71.Text = maxSO2index.ToString
+        concmax = Linq.Enumerable.Max(concNO2)
+        maxindex = Array.IndexOf(concNO2, concmax)
+        TextBox65.Text = concmax.ToString("F2")
+        TextBox71.Text = maxindex.ToString
 
         ' Print the highest concH2S
-        concSO2max = Linq.Enumerable.Max(concH2S)
-        maxSO2index = Array.IndexOf(concH2S, concSO2max)
-        TextBox66.Text = concSO2max.ToString("F2")
-        TextBox72.Text = maxSO2index.ToString
+        concmax = Linq.Enumerable.Max(concH2S)
+        maxindex = Array.IndexOf(concH2S, concmax)
+        TextBox66.Text = concmax.ToString("F2")
+        TextBox72.Text = maxindex.ToString
 
 
         ' Print the highest concp1
-        concSO2max = Linq.Enumerable.Max(concp1)
-        maxSO2index = Array.IndexOf(concp1, concSO2max)
-        TextBox67.Text = concSO2max.ToString("F2")
-        TextBox73.Text = maxSO2index.ToString
+        concmax = Linq.Enumerable.Max(concp1)
+        maxindex = Array.IndexOf(concp1, concmax)
+        TextBox67.Text = concmax.ToString("F2")
+        TextBox73.Text = maxindex.ToString
 
         ' Print the highest concp2
-        concSO2max = Linq.Enumerable.Max(concp2)
-        maxSO2index = Array.IndexOf(concp2, concSO2max)
-        TextBox68.Text = concSO2max.ToString("F2")
-        TextBox74.Text = maxSO2index.ToString
+        concmax = Linq.Enumerable.Max(concp2)
+        maxindex = Array.IndexOf(concp2, concmax)
+        TextBox68.Text = concmax.ToString("F2")
+        TextBox74.Text = maxindex.ToString
 
         ' Print the highest concp3
-        concSO2max = Linq.Enumerable.Max(concp3)
-        maxSO2index = Array.IndexOf(concp3, concSO2max)
-        TextBox69.Text = concSO2max.ToString("F2")
-        TextBox75.Text = maxSO2index.ToString
+        concmax = Linq.Enumerable.Max(concp3)
+        maxindex = Array.IndexOf(concp3, concmax)
+        TextBox69.Text = concmax.ToString("F2")
+        TextBox75.Text = maxindex.ToString
 
         TextBox76.Text = rhos.ToString("F3")
 
