@@ -10,10 +10,10 @@ Partial Public Class Form1
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         'la variabile di uscita è ResultsText
 
-        Dim index_speed As Integer
-        Dim curve As Boolean
-        Dim derivative As Boolean
-        Dim valve As Boolean
+        Dim atmclass As Integer
+        Dim switchvalve As Boolean
+        Dim pipeinlet As Boolean
+        Dim pipeoutlet As Boolean
 
         ' The doubles joined into the log with & use the current culture, so this keeps the
         ' decimal point as "." in every line. The setting stays on the UI thread after the handler
@@ -49,13 +49,13 @@ Partial Public Class Form1
 
             'CHECKBOXES
             If CheckBox1.Checked = True Then
-                curve = True
+                switchvalve = True
             End If
             If CheckBox5.Checked = True Then
-                derivative = True
+                pipeinlet = True
             End If
             If CheckBox6.Checked = True Then
-                valve = True
+                pipeoutlet = True
             End If
             If CheckBox7.Checked = True Then
                 fanexist = True
@@ -71,7 +71,7 @@ Partial Public Class Form1
             nmiter3_15 = Convert.ToDouble(TextBox82.Text, CultureInfo.InvariantCulture)
             nmiter3_2 = Convert.ToDouble(TextBox83.Text, CultureInfo.InvariantCulture)
 
-            index_speed = ComboBox1.SelectedIndex
+            atmclass = ComboBox1.SelectedIndex
 
             ' The field is a percentage, so 10 becomes 0.10.
             TH_overdesign = Convert.ToDouble(TextBox27.Text, CultureInfo.InvariantCulture) / 100
@@ -91,7 +91,7 @@ Partial Public Class Form1
         If CheckBox3.Checked = True Then
             ' The 1 m/s floor below runs after this height correction, so it applies to the
             ' corrected speed.
-            vwind = v_wind(vwind0, stackH, index_speed)
+            vwind = v_wind(vwind0, stackH, atmclass)
         Else
             vwind = vwind0
         End If
@@ -106,7 +106,7 @@ Partial Public Class Form1
         ' Each pollutant flow is divided by its molecular weight, so MW_p1..MW_p3 must be non-zero
         ' even when that pollutant's flow is zero. A 0/0 gives NaN, which then spreads into every
         ' later result.
-        moleflow = N2F / 28.0134 + O2F / 31.998 + CO2F / 44.01 + H2OF / 18.01 + ArF / 39.948 + SO2F / 64.066 + poll1F / MW_p1 + poll2F / MW_p2 + poll3F / MW_p3 + NO2F / 46.0055 + H2SF / 34.082 'kmol/h
+        moleflow = N2F / Mw_N2 + O2F / Mw_O2 + CO2F / Mw_CO2 + H2OF / Mw_H2O + ArF / Mw_Ar + SO2F / Mw_SO2 + poll1F / MW_p1 + poll2F / MW_p2 + poll3F / MW_p3 + NO2F / Mw_NO2 + H2SF / Mw_H2S 'kmol/h
 
         ' Guard against a zero/negative total flow (which would otherwise give a division by zero
         ' when the gas properties are computed below).
@@ -117,22 +117,22 @@ Partial Public Class Form1
 
         ' Mole fractions of the same terms that make up moleflow, so they sum to 1. For example,
         ' 28.0134 kg/h of N2 is 1 kmol/h.
-        yN2 = N2F / 28.0134 / moleflow
-        yO2 = O2F / 31.998 / moleflow
-        yCO2 = CO2F / 44.01 / moleflow
-        yH2O = H2OF / 18.01 / moleflow
-        yAr = ArF / 39.948 / moleflow
-        ySO2 = SO2F / 64.066 / moleflow
+        yN2 = N2F / Mw_N2 / moleflow
+        yO2 = O2F / Mw_O2 / moleflow
+        yCO2 = CO2F / Mw_CO2 / moleflow
+        yH2O = H2OF / Mw_H2O / moleflow
+        yAr = ArF / Mw_Ar / moleflow
+        ySO2 = SO2F / Mw_SO2 / moleflow
 
         yp1 = poll1F / MW_p1 / moleflow
         yp2 = poll2F / MW_p2 / moleflow
         yp3 = poll3F / MW_p3 / moleflow
-        yNO2 = NO2F / 46.0055 / moleflow
-        yH2S = H2SF / 34.082 / moleflow
+        yNO2 = NO2F / Mw_NO2 / moleflow
+        yH2S = H2SF / Mw_H2S / moleflow
 
         ' This weighted sum reduces to massflow / moleflow. For example, 1000 kg/h over 35 kmol/h
         ' gives 28.57.
-        MWgas = yN2 * 28.0134 + yO2 * 31.998 + yCO2 * 44.01 + yH2O * 18.01 + yAr * 39.948 + ySO2 * 64.066 + yp1 * MW_p1 + yp2 * MW_p2 + yp3 * MW_p3 + yNO2 * 46.0055 + yH2S * 34.082
+        MWgas = yN2 * Mw_N2 + yO2 * Mw_O2 + yCO2 * Mw_CO2 + yH2O * Mw_H2O + yAr * Mw_Ar + ySO2 * Mw_SO2 + yp1 * MW_p1 + yp2 * MW_p2 + yp3 * MW_p3 + yNO2 * Mw_NO2 + yH2S * Mw_H2S
 
         ResultsText.AppendText("Total amount of flue gas (kg/h): " & massflow)
         ResultsText.AppendText(Environment.NewLine)
@@ -193,7 +193,7 @@ Partial Public Class Form1
             End If
             vgas_tip = massflow / rhos / 3600 / (Math.PI / 4 * IDtip ^ 2)
 
-            deltaP = DPs(ID, IDtip, rhos, stackH, massflow, curve, derivative, valve, nelbow, nmiter1, nmiter15, nmiter2, nmiter3_1, nmiter3_15, nmiter3_2)
+            deltaP = DPs(ID, IDtip, rhos, stackH, massflow, switchvalve, pipeinlet, pipeoutlet, nelbow, nmiter1, nmiter15, nmiter2, nmiter3_1, nmiter3_15, nmiter3_2)
 
             ResultsText.AppendText("Stack deltaP (Pa): " & deltaP.ToString("F2") & vbCrLf)
 
@@ -237,7 +237,7 @@ Partial Public Class Form1
                     ResultsText.AppendText("Stack effect (Pa): " & stackeffect.ToString("F2"))
                     ResultsText.AppendText(Environment.NewLine)
 
-                    deltaP = DPs(ID, IDtip, rhos, stackH, massflow, curve, derivative, valve, nelbow, nmiter1, nmiter15, nmiter2, nmiter3_1, nmiter3_15, nmiter3_2)
+                    deltaP = DPs(ID, IDtip, rhos, stackH, massflow, switchvalve, pipeinlet, pipeoutlet, nelbow, nmiter1, nmiter15, nmiter2, nmiter3_1, nmiter3_15, nmiter3_2)
 
                     ResultsText.AppendText("Stack deltaP (Pa): " & deltaP.ToString("F2") & vbCrLf)
 
@@ -272,7 +272,7 @@ Partial Public Class Form1
             End If
             vgas_tip = massflow / rhos / 3600 / (Math.PI / 4 * IDtip ^ 2)
 
-            deltaP = DPs(ID, IDtip, rhos, stackH, massflow, curve, derivative, valve, nelbow, nmiter1, nmiter15, nmiter2, nmiter3_1, nmiter3_15, nmiter3_2)
+            deltaP = DPs(ID, IDtip, rhos, stackH, massflow, switchvalve, pipeinlet, pipeoutlet, nelbow, nmiter1, nmiter15, nmiter2, nmiter3_1, nmiter3_15, nmiter3_2)
             ResultsText.AppendText("Stack deltaP (Pa): " & deltaP.ToString("F2") & vbCrLf)
             deltaPorifice = orifice(ID, IDtip, rhos, massflow)
             ResultsText.AppendText("Tip deltaP (Pa): " & deltaPorifice.ToString("F2") & vbCrLf)
@@ -306,7 +306,7 @@ Partial Public Class Form1
         ResultsText.AppendText("--------------------------------------------------------" & vbCrLf)
 
         ' Plume rise uses the tip diameter and tip velocity, not the bore values.
-        dH = deltaH(massflow, TstackAVG, Tamb, IDtip, vgas_tip, vwind, index_speed)
+        dH = deltaH(massflow, TstackAVG, Tamb, IDtip, vgas_tip, vwind, atmclass)
         ResultsText.AppendText("Plume rise (m): " & dH.ToString("F2") & vbCrLf)
 
         He = dH + stackH
@@ -320,10 +320,10 @@ Partial Public Class Form1
         timer.Restart() ' Stop, reset, and restart the timer.
 
         If CheckBox4.Checked Then
-            Call gaussianmodel_MP(He, index_speed, vwind, SO2F, NO2F, H2SF, poll1F, poll2F, poll3F)
+            Call gaussianmodel_MP(He, atmclass, vwind, SO2F, NO2F, H2SF, poll1F, poll2F, poll3F)
             ResultsText.AppendText("Gaussian model completed: MULTI core code used" & vbCrLf)
         Else
-            Call gaussianmodel(He, index_speed, vwind, SO2F, NO2F, H2SF, poll1F, poll2F, poll3F)
+            Call gaussianmodel(He, atmclass, vwind, SO2F, NO2F, H2SF, poll1F, poll2F, poll3F)
             ResultsText.AppendText("Gaussian model completed: SINGLE core code used" & vbCrLf)
         End If
         timer.Stop()
@@ -401,24 +401,6 @@ Partial Public Class Form1
         End If
         ResultsText.AppendText("END PROGRAM" & vbCrLf)
 
-
-        Dim maxSO2, maxNO2, maxH2S, maxp1, maxp2, maxp3 As Double
-        Dim maxSO2index, maxNO2index, maxH2Sindex, maxp1index, maxp2index, maxp3index As Integer
-
-        maxSO2 = concSO2.Max()
-        ' Array.IndexOf returns the first index holding the maximum, so ties report the nearest
-        ' point.
-        maxSO2index = Array.IndexOf(concSO2, maxSO2)
-        maxNO2 = concNO2.Max()
-        maxNO2index = Array.IndexOf(concNO2, maxNO2)
-        maxH2S = concH2S.Max()
-        maxH2Sindex = Array.IndexOf(concH2S, maxH2S)
-        maxp1 = concp1.Max()
-        maxp1index = Array.IndexOf(concp1, maxp1)
-        maxp2 = concp2.Max()
-        maxp2index = Array.IndexOf(concp2, maxp2)
-        maxp3 = concp3.Max()
-        maxp3index = Array.IndexOf(concp3, maxp3)
 
         ' An open results window is closed first. The default instance is then created anew by
         ' Show, so it reads this run's values.
