@@ -9,86 +9,86 @@ Partial Public Class Form1
     ''' readCFG line for line.
     ''' </summary>
     Public Sub SaveCFG(ByVal filepath As String)
-        Dim SR As StreamWriter = New StreamWriter(filepath)
-        SR.WriteLine(TextBox1.Text.ToString)
-        SR.WriteLine(TextBox2.Text.ToString)
-        SR.WriteLine(TextBox3.Text.ToString)
-        SR.WriteLine(TextBox4.Text.ToString)
-        SR.WriteLine(TextBox5.Text.ToString)
-        SR.WriteLine(TextBox6.Text.ToString)
-        SR.WriteLine(TextBox7.Text.ToString)
-        SR.WriteLine(TextBox8.Text.ToString)
-        SR.WriteLine(TextBox9.Text.ToString)
-        SR.WriteLine(TextBox10.Text.ToString)
-        SR.WriteLine(TextBox11.Text.ToString)
-        SR.WriteLine(TextBox12.Text.ToString)
-        SR.WriteLine(TextBox13.Text.ToString)
-        SR.WriteLine(TextBox14.Text.ToString)
-        SR.WriteLine(TextBox15.Text.ToString)
-        SR.WriteLine(TextBox16.Text.ToString)
-        SR.WriteLine(TextBox17.Text.ToString)
-        SR.WriteLine(TextBox18.Text.ToString)
-        SR.WriteLine(TextBox19.Text.ToString)
-        SR.WriteLine(TextBox20.Text.ToString)
-        SR.WriteLine(TextBox21.Text.ToString)
-        SR.WriteLine(TextBox22.Text.ToString)
-        SR.WriteLine(TextBox23.Text.ToString)
-        SR.WriteLine(TextBox24.Text.ToString)
-        SR.WriteLine(TextBox25.Text.ToString)
-        SR.WriteLine(TextBox26.Text.ToString)
-        SR.WriteLine(TextBox27.Text.ToString)
+        Dim SW As StreamWriter = New StreamWriter(filepath)
+        SW.WriteLine(TextBox1.Text)
+        SW.WriteLine(TextBox2.Text)
+        SW.WriteLine(TextBox3.Text)
+        SW.WriteLine(TextBox4.Text)
+        SW.WriteLine(TextBox5.Text)
+        SW.WriteLine(TextBox6.Text)
+        SW.WriteLine(TextBox7.Text)
+        SW.WriteLine(TextBox8.Text)
+        SW.WriteLine(TextBox9.Text)
+        SW.WriteLine(TextBox10.Text)
+        SW.WriteLine(TextBox11.Text)
+        SW.WriteLine(TextBox12.Text)
+        SW.WriteLine(TextBox13.Text)
+        SW.WriteLine(TextBox14.Text)
+        SW.WriteLine(TextBox15.Text)
+        SW.WriteLine(TextBox16.Text)
+        SW.WriteLine(TextBox17.Text)
+        SW.WriteLine(TextBox18.Text)
+        SW.WriteLine(TextBox19.Text)
+        SW.WriteLine(TextBox20.Text)
+        SW.WriteLine(TextBox21.Text)
+        SW.WriteLine(TextBox22.Text)
+        SW.WriteLine(TextBox23.Text)
+        SW.WriteLine(TextBox24.Text)
+        SW.WriteLine(TextBox25.Text)
+        SW.WriteLine(TextBox26.Text)
+        SW.WriteLine(TextBox27.Text)
         ' These fields are written with two decimals, so a saved and reloaded value is rounded,
         ' for example 12.345 becomes 12.35.
-        SR.WriteLine(massflow.ToString("F2"))
-        SR.WriteLine(moleflow.ToString("F2"))
-        SR.WriteLine(vgas_tip.ToString("F2"))
-        SR.WriteLine(TstackAVG.ToString("F2"))
-        SR.WriteLine(stackeffect.ToString("F2"))
-        SR.WriteLine(deltaP.ToString("F2"))
-        SR.WriteLine(ID.ToString("F2"))
-        SR.WriteLine(dH.ToString("F2"))
-        SR.WriteLine(He.ToString("F2"))
-        SR.WriteLine(vwind.ToString("F2"))
-        SR.WriteLine(TextBox38.Text.ToString)
-        SR.WriteLine(TextBox39.Text.ToString)
-        SR.WriteLine(TextBox40.Text.ToString)
-        SR.WriteLine(TextBox41.Text.ToString)
-        SR.WriteLine(TextBox42.Text.ToString)
-        SR.WriteLine(TextBox43.Text.ToString)
-        SR.WriteLine(TextBox44.Text.ToString)
-        SR.WriteLine(TextBox45.Text.ToString)
-        SR.WriteLine(TextBox46.Text.ToString)
-        SR.WriteLine(TextBox47.Text.ToString)
-        SR.WriteLine(TextBox48.Text.ToString)
-        SR.WriteLine(TextBox49.Text.ToString)
-        SR.WriteLine(TextBox50.Text.ToString)
-        SR.WriteLine(TextBox51.Text.ToString)
-        SR.WriteLine(TextBox52.Text.ToString)
-        SR.WriteLine(TextBox53.Text.ToString)
-        SR.WriteLine(TextBox54.Text.ToString)
-        SR.WriteLine(TextBox55.Text.ToString)
-        SR.WriteLine(TextBox56.Text.ToString)
-        SR.WriteLine(deltaPorifice.ToString("F2"))
-        SR.WriteLine(IDtip.ToString("F2"))
-        SR.WriteLine(vgas.ToString("F2"))
-        SR.WriteLine(TextBox60.Text.ToString)
-        SR.WriteLine(TextBox61.Text.ToString)
-        SR.WriteLine(TextBox62.Text.ToString)
-        SR.WriteLine(TextBox63.Text.ToString)
-        SR.WriteLine(CheckBox1.Checked.ToString)
-        SR.WriteLine(CheckBox2.Checked.ToString)
-        SR.WriteLine(CheckBox3.Checked.ToString)
-        SR.WriteLine(CheckBox4.Checked.ToString)
-        SR.WriteLine(CheckBox5.Checked.ToString)
-        SR.WriteLine(CheckBox6.Checked.ToString)
-        SR.WriteLine(CheckBox7.Checked.ToString)
-        SR.WriteLine(TextBox78.Text.ToString)
-        SR.WriteLine(TextBox79.Text.ToString)
-        SR.WriteLine(TextBox80.Text.ToString)
-        SR.WriteLine(TextBox81.Text.ToString)
-        SR.WriteLine(TextBox82.Text.ToString)
-        SR.WriteLine(TextBox83.Text.ToString)
-        SR.Close()
+        SW.WriteLine(massflow.ToString("F2"))
+        SW.WriteLine(moleflow.ToString("F2"))
+        SW.WriteLine(vgas_tip.ToString("F2"))
+        SW.WriteLine(TstackAVG.ToString("F2"))
+        SW.WriteLine(stackeffect.ToString("F2"))
+        SW.WriteLine(deltaP.ToString("F2"))
+        SW.WriteLine(ID.ToString("F2"))
+        SW.WriteLine(dH.ToString("F2"))
+        SW.WriteLine(He.ToString("F2"))
+        SW.WriteLine(vwind.ToString("F2"))
+        SW.WriteLine(TextBox38.Text)
+        SW.WriteLine(TextBox39.Text)
+        SW.WriteLine(TextBox40.Text)
+        SW.WriteLine(TextBox41.Text)
+        SW.WriteLine(TextBox42.Text)
+        SW.WriteLine(TextBox43.Text)
+        SW.WriteLine(TextBox44.Text)
+        SW.WriteLine(TextBox45.Text)
+        SW.WriteLine(TextBox46.Text)
+        SW.WriteLine(TextBox47.Text)
+        SW.WriteLine(TextBox48.Text)
+        SW.WriteLine(TextBox49.Text)
+        SW.WriteLine(TextBox50.Text)
+        SW.WriteLine(TextBox51.Text)
+        SW.WriteLine(TextBox52.Text)
+        SW.WriteLine(TextBox53.Text)
+        SW.WriteLine(TextBox54.Text)
+        SW.WriteLine(TextBox55.Text)
+        SW.WriteLine(TextBox56.Text)
+        SW.WriteLine(deltaPorifice.ToString("F2"))
+        SW.WriteLine(IDtip.ToString("F2"))
+        SW.WriteLine(vgas.ToString("F2"))
+        SW.WriteLine(TextBox60.Text)
+        SW.WriteLine(TextBox61.Text)
+        SW.WriteLine(TextBox62.Text)
+        SW.WriteLine(TextBox63.Text)
+        SW.WriteLine(CheckBox1.Checked.ToString)
+        SW.WriteLine(CheckBox2.Checked.ToString)
+        SW.WriteLine(CheckBox3.Checked.ToString)
+        SW.WriteLine(CheckBox4.Checked.ToString)
+        SW.WriteLine(CheckBox5.Checked.ToString)
+        SW.WriteLine(CheckBox6.Checked.ToString)
+        SW.WriteLine(CheckBox7.Checked.ToString)
+        SW.WriteLine(TextBox78.Text)
+        SW.WriteLine(TextBox79.Text)
+        SW.WriteLine(TextBox80.Text)
+        SW.WriteLine(TextBox81.Text)
+        SW.WriteLine(TextBox82.Text)
+        SW.WriteLine(TextBox83.Text)
+        SW.Close()
     End Sub
     ''' <summary>
     ''' Reads one line per control in exactly the order SaveCFG writes them. Inserting, removing or
@@ -208,65 +208,65 @@ Partial Public Class Form1
         End If
         ' The startup molar flows divide each mass box by a divisor box. These parses have no
         ' error handling, so every box read here needs numeric designer text.
-        Dim mw_1 As Double
-        Dim mw_2 As Double
-        Dim massflow As Double
+        Dim mass As Double
+        Dim mw As Double
+        Dim kmol As Double
 
-        mw_1 = Convert.ToDouble(TextBox1.Text, CultureInfo.InvariantCulture)
-        mw_2 = Convert.ToDouble(TextBox38.Text, CultureInfo.InvariantCulture)
-        massflow = mw_1 / mw_2
-        TextBox46.Text = massflow.ToString("F2")
+        mass = Convert.ToDouble(TextBox1.Text, CultureInfo.InvariantCulture)
+        mw = Convert.ToDouble(TextBox38.Text, CultureInfo.InvariantCulture)
+        kmol = mass / mw
+        TextBox46.Text = kmol.ToString("F2")
 
-        mw_1 = Convert.ToDouble(TextBox2.Text, CultureInfo.InvariantCulture)
-        mw_2 = Convert.ToDouble(TextBox39.Text, CultureInfo.InvariantCulture)
-        massflow = mw_1 / mw_2
-        TextBox47.Text = massflow.ToString("F2")
+        mass = Convert.ToDouble(TextBox2.Text, CultureInfo.InvariantCulture)
+        mw = Convert.ToDouble(TextBox39.Text, CultureInfo.InvariantCulture)
+        kmol = mass / mw
+        TextBox47.Text = kmol.ToString("F2")
 
-        mw_1 = Convert.ToDouble(TextBox18.Text, CultureInfo.InvariantCulture)
-        mw_2 = Convert.ToDouble(TextBox40.Text, CultureInfo.InvariantCulture)
-        massflow = mw_1 / mw_2
-        TextBox48.Text = massflow.ToString("F2")
+        mass = Convert.ToDouble(TextBox18.Text, CultureInfo.InvariantCulture)
+        mw = Convert.ToDouble(TextBox40.Text, CultureInfo.InvariantCulture)
+        kmol = mass / mw
+        TextBox48.Text = kmol.ToString("F2")
 
-        mw_1 = Convert.ToDouble(TextBox3.Text, CultureInfo.InvariantCulture)
-        mw_2 = Convert.ToDouble(TextBox41.Text, CultureInfo.InvariantCulture)
-        massflow = mw_1 / mw_2
-        TextBox49.Text = massflow.ToString("F2")
+        mass = Convert.ToDouble(TextBox3.Text, CultureInfo.InvariantCulture)
+        mw = Convert.ToDouble(TextBox41.Text, CultureInfo.InvariantCulture)
+        kmol = mass / mw
+        TextBox49.Text = kmol.ToString("F2")
 
-        mw_1 = Convert.ToDouble(TextBox7.Text, CultureInfo.InvariantCulture)
-        mw_2 = Convert.ToDouble(TextBox42.Text, CultureInfo.InvariantCulture)
-        massflow = mw_1 / mw_2
-        TextBox50.Text = massflow.ToString("F2")
+        mass = Convert.ToDouble(TextBox7.Text, CultureInfo.InvariantCulture)
+        mw = Convert.ToDouble(TextBox42.Text, CultureInfo.InvariantCulture)
+        kmol = mass / mw
+        TextBox50.Text = kmol.ToString("F2")
 
-        mw_1 = Convert.ToDouble(TextBox4.Text, CultureInfo.InvariantCulture)
-        mw_2 = Convert.ToDouble(TextBox43.Text, CultureInfo.InvariantCulture)
-        massflow = mw_1 / mw_2
-        TextBox51.Text = massflow.ToString("F2")
+        mass = Convert.ToDouble(TextBox4.Text, CultureInfo.InvariantCulture)
+        mw = Convert.ToDouble(TextBox43.Text, CultureInfo.InvariantCulture)
+        kmol = mass / mw
+        TextBox51.Text = kmol.ToString("F2")
 
-        mw_1 = Convert.ToDouble(TextBox20.Text, CultureInfo.InvariantCulture)
-        mw_2 = Convert.ToDouble(TextBox44.Text, CultureInfo.InvariantCulture)
-        massflow = mw_1 / mw_2
-        TextBox52.Text = massflow.ToString("F2")
+        mass = Convert.ToDouble(TextBox20.Text, CultureInfo.InvariantCulture)
+        mw = Convert.ToDouble(TextBox44.Text, CultureInfo.InvariantCulture)
+        kmol = mass / mw
+        TextBox52.Text = kmol.ToString("F2")
 
-        mw_1 = Convert.ToDouble(TextBox23.Text, CultureInfo.InvariantCulture)
-        mw_2 = Convert.ToDouble(TextBox45.Text, CultureInfo.InvariantCulture)
-        massflow = mw_1 / mw_2
-        TextBox53.Text = massflow.ToString("F2")
+        mass = Convert.ToDouble(TextBox23.Text, CultureInfo.InvariantCulture)
+        mw = Convert.ToDouble(TextBox45.Text, CultureInfo.InvariantCulture)
+        kmol = mass / mw
+        TextBox53.Text = kmol.ToString("F2")
 
-        mw_1 = Convert.ToDouble(TextBox6.Text, CultureInfo.InvariantCulture)
-        mw_2 = Convert.ToDouble(TextBox5.Text, CultureInfo.InvariantCulture)
-        massflow = mw_1 / mw_2
-        TextBox54.Text = massflow.ToString("F2")
+        mass = Convert.ToDouble(TextBox6.Text, CultureInfo.InvariantCulture)
+        mw = Convert.ToDouble(TextBox5.Text, CultureInfo.InvariantCulture)
+        kmol = mass / mw
+        TextBox54.Text = kmol.ToString("F2")
 
-        mw_1 = Convert.ToDouble(TextBox11.Text, CultureInfo.InvariantCulture)
-        mw_2 = Convert.ToDouble(TextBox10.Text, CultureInfo.InvariantCulture)
-        massflow = mw_1 / mw_2
-        TextBox55.Text = massflow.ToString("F2")
+        mass = Convert.ToDouble(TextBox11.Text, CultureInfo.InvariantCulture)
+        mw = Convert.ToDouble(TextBox10.Text, CultureInfo.InvariantCulture)
+        kmol = mass / mw
+        TextBox55.Text = kmol.ToString("F2")
 
 
-        mw_1 = Convert.ToDouble(TextBox8.Text, CultureInfo.InvariantCulture)
-        mw_2 = Convert.ToDouble(TextBox9.Text, CultureInfo.InvariantCulture)
-        massflow = mw_1 / mw_2
-        TextBox56.Text = massflow.ToString("F2")
+        mass = Convert.ToDouble(TextBox8.Text, CultureInfo.InvariantCulture)
+        mw = Convert.ToDouble(TextBox9.Text, CultureInfo.InvariantCulture)
+        kmol = mass / mw
+        TextBox56.Text = kmol.ToString("F2")
 
         ' TextBox14 must be set before TextBox26, because TextBox26's handler caps it at
         ' TextBox14. With TextBox14 still at 2.0, setting TextBox26 to 2.5 would drop it to 2.0.
@@ -325,8 +325,8 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub TextBox1_TextChanged(sender As Object, e As EventArgs) Handles TextBox1.TextChanged
         Try
-            Dim massflow As Double = TextBox1.Text / 28.0134
-            TextBox46.Text = massflow.ToString("F2")
+            Dim kmol As Double = TextBox1.Text / Mw_N2
+            TextBox46.Text = kmol.ToString("F2")
             calcmassflow()
         Catch
             TextBox46.Text = "0"
@@ -335,8 +335,8 @@ Partial Public Class Form1
 
     Private Sub TextBox2_TextChanged(sender As Object, e As EventArgs) Handles TextBox2.TextChanged
         Try
-            Dim massflow As Double = TextBox2.Text / 31.998
-            TextBox47.Text = massflow.ToString("F2")
+            Dim kmol As Double = TextBox2.Text / Mw_O2
+            TextBox47.Text = kmol.ToString("F2")
             calcmassflow()
         Catch
             TextBox47.Text = "0"
@@ -345,8 +345,8 @@ Partial Public Class Form1
 
     Private Sub TextBox18_TextChanged(sender As Object, e As EventArgs) Handles TextBox18.TextChanged
         Try
-            Dim massflow As Double = TextBox18.Text / 39.948
-            TextBox48.Text = massflow.ToString("F2")
+            Dim kmol As Double = TextBox18.Text / Mw_Ar
+            TextBox48.Text = kmol.ToString("F2")
             calcmassflow()
         Catch
             TextBox48.Text = "0"
@@ -355,8 +355,8 @@ Partial Public Class Form1
 
     Private Sub TextBox3_TextChanged(sender As Object, e As EventArgs) Handles TextBox3.TextChanged
         Try
-            Dim massflow As Double = TextBox3.Text / 44.01
-            TextBox49.Text = massflow.ToString("F2")
+            Dim kmol As Double = TextBox3.Text / Mw_CO2
+            TextBox49.Text = kmol.ToString("F2")
             calcmassflow()
         Catch
             TextBox49.Text = "0"
@@ -365,8 +365,8 @@ Partial Public Class Form1
 
     Private Sub TextBox7_TextChanged(sender As Object, e As EventArgs) Handles TextBox7.TextChanged
         Try
-            Dim massflow As Double = TextBox7.Text / 18.01
-            TextBox50.Text = massflow.ToString("F2")
+            Dim kmol As Double = TextBox7.Text / Mw_H2O
+            TextBox50.Text = kmol.ToString("F2")
             calcmassflow()
         Catch
             TextBox50.Text = "0"
@@ -375,8 +375,8 @@ Partial Public Class Form1
 
     Private Sub TextBox4_TextChanged(sender As Object, e As EventArgs) Handles TextBox4.TextChanged
         Try
-            Dim massflow As Double = TextBox4.Text / 64.066
-            TextBox51.Text = massflow.ToString("F2")
+            Dim kmol As Double = TextBox4.Text / Mw_SO2
+            TextBox51.Text = kmol.ToString("F2")
             calcmassflow()
         Catch
             TextBox51.Text = "0"
@@ -385,8 +385,8 @@ Partial Public Class Form1
 
     Private Sub TextBox20_TextChanged(sender As Object, e As EventArgs) Handles TextBox20.TextChanged
         Try
-            Dim massflow As Double = TextBox20.Text / 46.0055
-            TextBox52.Text = massflow.ToString("F2")
+            Dim kmol As Double = TextBox20.Text / Mw_NO2
+            TextBox52.Text = kmol.ToString("F2")
             calcmassflow()
         Catch
             TextBox52.Text = "0"
@@ -395,8 +395,8 @@ Partial Public Class Form1
 
     Private Sub TextBox23_TextChanged(sender As Object, e As EventArgs) Handles TextBox23.TextChanged
         Try
-            Dim massflow As Double = TextBox23.Text / 34.082
-            TextBox53.Text = massflow.ToString("F2")
+            Dim kmol As Double = TextBox23.Text / Mw_H2S
+            TextBox53.Text = kmol.ToString("F2")
             calcmassflow()
         Catch
             TextBox53.Text = "0"
@@ -417,8 +417,8 @@ Partial Public Class Form1
             ' Refreshes TextBox54 here so a new divisor shows at once, without waiting for
             ' TextBox6 to change.
             Try
-                Dim massflow As Double = TextBox6.Text / MW_p1
-                TextBox54.Text = massflow.ToString("F2")
+                Dim kmol As Double = TextBox6.Text / MW_p1
+                TextBox54.Text = kmol.ToString("F2")
             Catch
                 TextBox54.Text = "0"
             End Try
@@ -468,8 +468,8 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub TextBox6_TextChanged(sender As Object, e As EventArgs) Handles TextBox6.TextChanged
         Try
-            Dim massflow As Double = TextBox6.Text / MW_p1
-            TextBox54.Text = massflow.ToString("F2")
+            Dim kmol As Double = TextBox6.Text / MW_p1
+            TextBox54.Text = kmol.ToString("F2")
             calcmassflow()
         Catch
             TextBox54.Text = "0"
@@ -478,8 +478,8 @@ Partial Public Class Form1
 
     Private Sub TextBox11_TextChanged(sender As Object, e As EventArgs) Handles TextBox11.TextChanged
         Try
-            Dim massflow As Double = TextBox11.Text / MW_p2
-            TextBox55.Text = massflow.ToString("F2")
+            Dim kmol As Double = TextBox11.Text / MW_p2
+            TextBox55.Text = kmol.ToString("F2")
             calcmassflow()
         Catch
             TextBox55.Text = "0"
@@ -488,8 +488,8 @@ Partial Public Class Form1
 
     Private Sub TextBox8_TextChanged(sender As Object, e As EventArgs) Handles TextBox8.TextChanged
         Try
-            Dim massflow As Double = TextBox8.Text / MW_p3
-            TextBox56.Text = massflow.ToString("F2")
+            Dim kmol As Double = TextBox8.Text / MW_p3
+            TextBox56.Text = kmol.ToString("F2")
             calcmassflow()
         Catch
             TextBox56.Text = "0"
@@ -567,17 +567,17 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub TextBox26_TextChanged(sender As Object, e As EventArgs) Handles TextBox26.TextChanged
         Try
-            Dim sr As Double = Convert.ToDouble(TextBox26.Text, CultureInfo.InvariantCulture)
-            Dim sr1 As Double = Convert.ToDouble(TextBox14.Text, CultureInfo.InvariantCulture)
-            If (sr < 0) Then
+            Dim tip As Double = Convert.ToDouble(TextBox26.Text, CultureInfo.InvariantCulture)
+            Dim bore As Double = Convert.ToDouble(TextBox14.Text, CultureInfo.InvariantCulture)
+            If (tip < 0) Then
                 TextBox26.Text = Convert.ToString(0.01)
             Else
-                If (sr1 < sr) Then
+                If (bore < tip) Then
                     TextBox26.Text = TextBox14.Text
                 End If
             End If
         Catch ex As Exception
-            TextBox26.Text = Convert.ToString(TextBox14.Text, CultureInfo.InvariantCulture)
+            TextBox26.Text = TextBox14.Text
         End Try
 
     End Sub
